@@ -762,8 +762,9 @@ Namespace ASP
             ' repeater and the Save button refresh together on a partial postback.
             ctrl.ContentTemplate = New CompiledTemplateBuilder(New BuildTemplateMethod(AddressOf Me.__BuildControl__control9))
             ctrl.ID = "UpdatePanel1"
-            ' The inline style makes the panel fill its container with no padding.
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 100%; box-sizing: border-box; padding: 0px;")
+            ' The inline style makes the panel fill its container with no padding. The cast is
+            ' tested first, since an UpdatePanel that is no IAttributeAccessor cannot take it.
+            If TypeOf CObj(ctrl) Is IAttributeAccessor Then CType(CObj(ctrl), IAttributeAccessor).SetAttribute("style", "width: 100%; height: 100%; box-sizing: border-box; padding: 0px;")
             Return ctrl
         End Function
 
