@@ -46,8 +46,11 @@ Module Site
         Return driver
     End Function
 
-    Public Sub WaitUntilShown(ByVal driver As ChromeDriver, ByVal id As String)
+    ''' <summary>Presses Save and waits until its asynchronous postback has ended.</summary>
+    Public Sub Save(ByVal driver As ChromeDriver)
+        driver.FindElement(By.Id("BtnSave")).Click()
         Dim wait As New WebDriverWait(driver, TimeSpan.FromSeconds(20))
-        wait.Until(Function(d) d.FindElement(By.Id(id)).Displayed)
+        wait.Until(Function(d) Not CBool(driver.ExecuteScript(
+            "return Sys.WebForms.PageRequestManager.getInstance().get_isInAsyncPostBack()")))
     End Sub
 End Module
