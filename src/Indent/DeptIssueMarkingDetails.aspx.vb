@@ -53,4 +53,50 @@ Partial Public Class Indent_DeptIssueMarkingDetails
         RptChildItemDetails.DataSource = ds.Tables(1)
         RptChildItemDetails.DataBind()
     End Sub
+
+    ''' <summary>
+    ''' Records every ticked row as received, with its damage flag, found by the row's posted
+    ''' hidden keys; then binds the list again, which no longer shows those rows.
+    ''' </summary>
+    Protected Sub BtnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnSave.Click
+        Dim marked As New List(Of RepeaterItem)
+        For Each item As RepeaterItem In RptChildItemDetails.Items
+            If CType(item.FindControl("chkmarkchild"), HtmlInputCheckBox).Checked Then marked.Add(item)
+        Next
+        If marked.Count = 0 Then
+            ShowScript("ShowError('Tick the items received, then save.');")
+            Return
+        End If
+        Try
+            Using con As Npgsql.NpgsqlConnection = OpenConnection(), tran As Npgsql.NpgsqlTransaction = con.BeginTransaction()
+                For Each item As RepeaterItem In marked
+                    Dim cmd As New Npgsql.NpgsqlCommand(
+                        "UPDATE store_issue_item SET received = true, damaged = @Damaged" &
+                        " WHERE itc_doctype = @DocType AND itc_docno = @DocNo AND itc_slno = @ItcSlno" &
+                        " AND it_code = @ItCode AND imc_slno = @SicSlno", con, tran)
+                    cmd.Parameters.AddWithValue("Damaged", CType(item.FindControl("chkDamage"), HtmlInputCheckBox).Checked)
+                    cmd.Parameters.AddWithValue("DocType", Posted(item, "hidDocType"))
+                    cmd.Parameters.AddWithValue("DocNo", Posted(item, "hidDocNo"))
+                    cmd.Parameters.AddWithValue("ItcSlno", CInt(Posted(item, "hidItcSlno")))
+                    cmd.Parameters.AddWithValue("ItCode", Posted(item, "hidItCode"))
+                    cmd.Parameters.AddWithValue("SicSlno", CInt(Posted(item, "hidSicSlno")))
+                    cmd.ExecuteNonQuery()
+                Next
+                tran.Commit()
+            End Using
+            FillIssueDetails()
+            ShowScript("ShowMessage('" & marked.Count & " item(s) marked received.');")
+        Catch ex As Exception
+            ShowScript("ShowError('" & System.Web.HttpUtility.JavaScriptStringEncode(ex.Message) & "');")
+        End Try
+    End Sub
+
+    Private Shared Function Posted(ByVal item As RepeaterItem, ByVal id As String) As String
+        Return CType(item.FindControl(id), HtmlInputHidden).Value
+    End Function
+
+    ''' <summary>Runs the script once the page or the asynchronous postback has loaded.</summary>
+    Private Sub ShowScript(ByVal script As String)
+        ScriptManager.RegisterStartupScript(Me, Me.GetType(), "Message", script, True)
+    End Sub
 End Class
