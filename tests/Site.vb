@@ -3,7 +3,7 @@ Imports OpenQA.Selenium.Support.UI
 
 ''' <summary>What the tests share: the running site's page, its database and a browser.</summary>
 Module Site
-    Public ReadOnly PageUrl As String = "http://127.0.0.1:8080/Indent/DeptIssueMarkingDetails.aspx"
+    Public Const PageUrl As String = "http://127.0.0.1:8080/Indent/DeptIssueMarkingDetails.aspx"
     Private Const ConnectionString As String = "Host=127.0.0.1;Port=5432;Database=indent;Username=indent;Password=indent"
 
     ''' <summary>Puts in the issue, with its items 1 to itemCount, in place of an earlier run's.</summary>

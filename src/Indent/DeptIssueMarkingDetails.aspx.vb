@@ -45,7 +45,7 @@ Partial Public Class Indent_DeptIssueMarkingDetails
         End Using
         If ds.Tables(0).Rows.Count > 0 Then
             Dim header As DataRow = ds.Tables(0).Rows(0)
-            txtIssueno.Text = CStr(header("sin_no"))
+            txtIssueno.Text = header("sin_no").ToString()
             txtIssuedate.Text = CStr(header("sin_date"))
             txtOutlet.Text = header("outlet").ToString()
             txtRec.Text = header("received_by").ToString()
