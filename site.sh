@@ -7,6 +7,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 root=$PWD
 run=$root/.run
+nginx=(nginx -p "$run/" -c "$root/nginx.conf" -e "$run/error.log")
 pg=$(ls /etc/postgresql 2>/dev/null | tail -n 1)
 
 install() {
@@ -36,7 +37,7 @@ start() {
     mkdir -p "$run/tmp"
     nohup fastcgi-mono-server4 /applications=/:"$root/src/" /socket=tcp:127.0.0.1:9000 >"$run/fastcgi.log" 2>&1 &
     echo $! >"$run/fastcgi.pid"
-    nginx -p "$run/" -c "$root/nginx.conf" -e "$run/error.log"
+    "${nginx[@]}"
     # Wait until the site answers.
     for _ in $(seq 60); do
         curl -sf -o /dev/null "http://127.0.0.1:8080/Indent/DeptIssueMarkingDetails.aspx" && break
@@ -46,7 +47,7 @@ start() {
 }
 
 stop_host() {
-    [ -f "$run/nginx.pid" ] && nginx -p "$run/" -c "$root/nginx.conf" -e "$run/error.log" -s quit || true
+    [ -f "$run/nginx.pid" ] && "${nginx[@]}" -s quit || true
     [ -f "$run/fastcgi.pid" ] && kill "$(cat "$run/fastcgi.pid")" 2>/dev/null || true
     rm -f "$run/fastcgi.pid"
 }
