@@ -1,7 +1,7 @@
 Imports System.Net.Http
 Imports System.Text.RegularExpressions
 
-''' <summary>Job 1: opening an issue shows its header and its items not yet marked.</summary>
+''' <summary>Opening an issue shows its header and its items not yet marked.</summary>
 Public Class OpenIssueTests
     Private Shared ReadOnly Http As New HttpClient()
 

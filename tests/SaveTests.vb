@@ -1,6 +1,6 @@
 Imports OpenQA.Selenium.Chrome
 
-''' <summary>Job 2: ticked rows are saved as received, with their damage flag.</summary>
+''' <summary>Ticked rows are saved as received, with their damage flag.</summary>
 Public Class SaveTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports OpenQA.Selenium.Chrome
 
-''' <summary>Job 3: the mark-all box, and the Damage column shown while a row is marked.</summary>
+''' <summary>The mark-all box, and the Damage column shown while a row is marked.</summary>
 Public Class ScriptTests
 
     <Fact>
