@@ -701,7 +701,7 @@ Namespace ASP
             ctrl.Text = " Save "
             ctrl.CssClass = "NewButton"
             CType(ctrl, IAttributeAccessor).SetAttribute("Style", "padding: 5px; height: 37px; width: 100px;")
-            ctrl.TabIndex = CType(4, Short)
+            ctrl.TabIndex = 4
             Return ctrl
         End Function
 
@@ -764,7 +764,7 @@ Namespace ASP
             ctrl.ID = "UpdatePanel1"
             ' The inline style makes the panel fill its container with no padding. The cast is
             ' tested first, since an UpdatePanel that is no IAttributeAccessor cannot take it.
-            If TypeOf CObj(ctrl) Is IAttributeAccessor Then CType(CObj(ctrl), IAttributeAccessor).SetAttribute("style", "width: 100%; height: 100%; box-sizing: border-box; padding: 0px;")
+            If TypeOf ctrl Is IAttributeAccessor Then CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 100%; height: 100%; box-sizing: border-box; padding: 0px;")
             Return ctrl
         End Function
 
