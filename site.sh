@@ -7,6 +7,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 root=$PWD
 run=$root/.run
+page=http://127.0.0.1:8080/Indent/DeptIssueMarkingDetails.aspx
 nginx=(nginx -p "$run/" -c "$root/nginx.conf" -e "$run/error.log")
 pg=$(ls /etc/postgresql 2>/dev/null | tail -n 1)
 
@@ -40,10 +41,10 @@ start() {
     "${nginx[@]}"
     # Wait until the site answers.
     for _ in $(seq 60); do
-        curl -sf -o /dev/null "http://127.0.0.1:8080/Indent/DeptIssueMarkingDetails.aspx" && break
+        curl -sf -o /dev/null "$page" && break
         sleep 1
     done
-    echo "http://127.0.0.1:8080/Indent/DeptIssueMarkingDetails.aspx?IssueNo=<issue number>&Module=<module>"
+    echo "$page?IssueNo=<issue number>&Module=<module>"
 }
 
 stop_host() {
